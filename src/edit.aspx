@@ -12,6 +12,36 @@
 <telerik:RadCodeBlock ID="RadCodeBlock1" runat="server">
     <script type="text/javascript">
         var descriptionClientID = '<%=Description.ClientID%>';
+
+        // The page's controls share one naming container, so each client id is that of
+        // Description with the control's own id in its place.
+        function pageElement(id) {
+            return document.getElementById(descriptionClientID.replace(/Description$/, id));
+        }
+
+        // The check posts the page; until it returns, the button shows that a check is under way.
+        function ShowADCheckImage() {
+            showCheckUnderWay(pageElement('CheckPasswordButton'));
+        }
+
+        function ShowADCheckImage2() {
+            showCheckUnderWay(pageElement('CheckPasswordButton2'));
+        }
+
+        function showCheckUnderWay(button) {
+            button.style.opacity = '0.3';
+            button.title = 'Checking the password against Active Directory...';
+            document.body.style.cursor = 'wait';
+        }
+
+        function ShowVerifyStatus(message) {
+            alert(message);
+        }
+
+        // The stored key is never put into the page, so a new window reads it from the server.
+        function viewPrivateKey() {
+            window.open('viewprivatekey.aspx', 'PrivateKey', 'width=700,height=500,scrollbars=yes,resizable=yes');
+        }
     </script>
 </telerik:RadCodeBlock>
 </head>

@@ -118,13 +118,13 @@ Namespace ASP
 
         Private Sub __RenderRadCodeBlock1(ByVal __w As HtmlTextWriter, ByVal parameterContainer As Control)
             Me.__PageInspector_BeginRenderTracing(New Object() {__w, "/Passwordstate8/admin/privilegedaccounts/edit.aspx", 704, 317, True})
-            Me.WriteUTF8ResourceString(__w, 0, 317, True)
+            Me.WriteUTF8ResourceString(__w, 0, 72, True)
             Me.__PageInspector_EndRenderTracing(New Object() {__w})
             Me.__PageInspector_BeginRenderTracing(New Object() {__w, "/Passwordstate8/admin/privilegedaccounts/edit.aspx", 1021, 25, False})
             __w.Write(Me.Description.ClientID)
             Me.__PageInspector_EndRenderTracing(New Object() {__w})
             Me.__PageInspector_BeginRenderTracing(New Object() {__w, "/Passwordstate8/admin/privilegedaccounts/edit.aspx", 1046, 1654, True})
-            Me.WriteUTF8ResourceString(__w, 317, 1654, True)
+            Me.WriteUTF8ResourceString(__w, 72, 1209, True)
             Me.__PageInspector_EndRenderTracing(New Object() {__w})
         End Sub
 
