@@ -11,18 +11,16 @@ Namespace Passwordstate
         ''' <summary>Parameters come as pairs of name and value.</summary>
         Friend Shared Function Query(ByVal SQL As String, ByVal ParamArray Parameters() As Object) As DataTable
             Dim Results As New DataTable
-            Using cmd As MySqlCommand = CreateCommand(SQL, Parameters), da As New MySqlDataAdapter(cmd)
+            Using cmd As MySqlCommand = CreateCommand(SQL, Parameters), Connection As MySqlConnection = cmd.Connection, da As New MySqlDataAdapter(cmd)
                 da.Fill(Results)
-                cmd.Connection.Dispose()
             End Using
             Return Results
         End Function
 
         Friend Shared Sub Execute(ByVal SQL As String, ByVal ParamArray Parameters() As Object)
-            Using cmd As MySqlCommand = CreateCommand(SQL, Parameters)
-                cmd.Connection.Open()
+            Using cmd As MySqlCommand = CreateCommand(SQL, Parameters), Connection As MySqlConnection = cmd.Connection
+                Connection.Open()
                 cmd.ExecuteNonQuery()
-                cmd.Connection.Dispose()
             End Using
         End Sub
 
