@@ -7,7 +7,8 @@ RUN="$ROOT/.run"
 WEB_PORT="${WEB_PORT:-8080}"
 FASTCGI_PORT="${FASTCGI_PORT:-9000}"
 SITE_URL="http://127.0.0.1:$WEB_PORT"
-# The password of the directory user corp\jsmith, the same as the seeded account's in schema.sql.
+# The password of the directory user corp\jsmith (UPN jsmith@localhost:3268), the same as the seeded
+# account's in schema.sql.
 AD_USER_PASSWORD='Winter-2026!x'
 
 wait_for() {  # wait_for DESCRIPTION SECONDS COMMAND...
@@ -47,6 +48,11 @@ start_directory() {
 \tntp signd socket directory = $dir/ntp_signd\\
 \tlog file = $dir/samba.log" "$conf"
     samba-tool user create jsmith "$AD_USER_PASSWORD" -s "$conf" > /dev/null
+    # Its UPN takes the suffix that the CORP domain row names as FQDN, so that the user@domain form of
+    # the check reaches this server. Only "user edit" accepts that suffix; its editor is this script.
+    printf '#!/bin/sh\nsed -i "s/^userPrincipalName: .*/userPrincipalName: jsmith@localhost:3268/" "$1"\n' > "$dir/upn-editor"
+    chmod +x "$dir/upn-editor"
+    samba-tool user edit jsmith -s "$conf" --editor="$dir/upn-editor" > /dev/null
     samba -i -M single -s "$conf" > "$dir/samba.out" 2>&1 &
     echo $! > "$dir/samba.pid"
     wait_for Samba 30 bash -c "exec 3<>/dev/tcp/127.0.0.1/3268"
@@ -89,10 +95,15 @@ start_all() {
 }
 
 stop_all() {
-    [ -f "$RUN/nginx/nginx.pid" ] && kill "$(cat "$RUN/nginx/nginx.pid")" 2> /dev/null
-    [ -f "$RUN/mono/fastcgi.pid" ] && kill "$(cat "$RUN/mono/fastcgi.pid")" 2> /dev/null
-    [ -f "$RUN/ad/samba.pid" ] && kill -TERM "$(cat "$RUN/ad/samba.pid")" 2> /dev/null
-    [ -f "$RUN/db/mysqld.pid" ] && kill "$(cat "$RUN/db/mysqld.pid")" 2> /dev/null
+    # Each server is stopped even when another has already exited, then waited for until it has let
+    # go of its port and folder, so that a new start can follow at once.
+    local pid pids=""
+    for file in "$RUN/nginx/nginx.pid" "$RUN/mono/fastcgi.pid" "$RUN/ad/samba.pid" "$RUN/db/mysqld.pid"; do
+        [ -f "$file" ] && pid="$(cat "$file")" && kill -TERM "$pid" 2> /dev/null && pids="$pids $pid"
+    done
+    for pid in $pids; do
+        for _ in $(seq 300); do kill -0 "$pid" 2> /dev/null || break; sleep 0.2; done
+    done
     rm -f "$RUN"/*/*.pid
     return 0
 }

@@ -57,12 +57,24 @@ Public Class CheckPasswordTests
     End Sub
 
     <Fact>
-    Public Sub Check_UserPrincipalNameBindsToItsDomainName()
-        ' corp.example.com does not resolve here, so the bind fails and is logged.
-        Dim Page As SiteClient = SiteClient.OpenEditor(1).Click("CheckPasswordButton", "UserName", "jsmith@corp.example.com")
+    Public Sub Check_UserPrincipalNameMatchesOnlyTheRightPassword()
+        Dim Page As SiteClient = SiteClient.OpenEditor(1)
 
-        Assert.Equal(NotFound, Page.VerifyStatus())
+        Assert.Equal(Matches, Page.Click("CheckPasswordButton", "UserName", "jsmith@localhost:3268").VerifyStatus())
+        Assert.Equal(NotFound, Page.Click("CheckPasswordButton", "UserName", "jsmith@localhost:3268", "Password", "Wrong-pass1", "ConfirmPassword", "Wrong-pass1").VerifyStatus())
         Assert.Equal("1", ErrorCount())
+    End Sub
+
+    <Fact>
+    Public Sub Check_RepeatedChecksKeepTheSiteServing()
+        ' Mono's own directory classes brought the whole server down within a few hundred checks.
+        Dim Page As SiteClient = SiteClient.OpenEditor(1)
+        For i As Integer = 1 To 2000
+            Dim Password As String = If(i Mod 2 = 0, "Winter-2026!x", "Wrong-pass1")
+            Page.Click("CheckPasswordButton", "UserName", If(i Mod 4 < 2, "corp\jsmith", "jsmith@localhost:3268"), "Password", Password, "ConfirmPassword", Password)
+            Assert.Equal(If(i Mod 2 = 0, Matches, NotFound), Page.VerifyStatus())
+        Next
+        Assert.Equal("/admin/privilegedaccounts/edit.aspx", SiteClient.OpenEditor(1).Path)
     End Sub
 
 End Class
