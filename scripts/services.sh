@@ -97,7 +97,7 @@ start_all() {
 stop_all() {
     # Each server is stopped even when another has already exited, then waited for until it has let
     # go of its port and folder, so that a new start can follow at once.
-    local pid pids=""
+    local file pid pids=""
     for file in "$RUN/nginx/nginx.pid" "$RUN/mono/fastcgi.pid" "$RUN/ad/samba.pid" "$RUN/db/mysqld.pid"; do
         [ -f "$file" ] && pid="$(cat "$file")" && kill -TERM "$pid" 2> /dev/null && pids="$pids $pid"
     done
