@@ -68,7 +68,7 @@ Namespace System.DirectoryServices
                     Number(1, 0), EqualityFilter(Filter), Ber(&H30, Attributes)))
                 Do
                     Dim Response() As Byte = Receive(Connection, Operation)
-                    If Operation = &H64 AndAlso Found Is Nothing Then Found = New SearchResult
+                    If Operation = &H64 Then Found = New SearchResult
                     If Operation = &H65 Then CheckResult(Response) : Exit Do
                 Loop
 
