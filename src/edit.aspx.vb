@@ -198,7 +198,7 @@ Partial Class admin_privilegedaccounts_edit
                 Password.Attributes.Add("value", dr1("Password").ToString)
                 ConfirmPassword.Attributes.Add("value", dr1("Password").ToString)
 
-                AccountTypes.SelectedItem.Text = dr1("AccountType").ToString
+                AccountTypes.SelectedIndex = AccountTypes.FindItemIndexByText(dr1("AccountType").ToString)
                 PasswordID.Text = dr1("PasswordID").ToString
                 Sites.SelectedValue = dr1("SiteID")
                 KeyType.SelectedValue = dr1("KeyType").ToString
@@ -631,8 +631,12 @@ Partial Class admin_privilegedaccounts_edit
 
         ADInfo_DT.Dispose()
 
-        ' If no domain row matches the FQDN, RequiresLDAP keeps its default True, so the check
-        ' still binds straight to the FQDN without SSL instead of refusing.
+        ' As in AuthenticateAccount, a domain that has no row is refused before any bind.
+        If ADInfo_DT.Rows.Count = 0 Then
+            RadAjaxManager1.Alert("In order to validate a domain account, you must add the appropriate domain onto the screen Administration -> Passwordstate Administration -> Active Directory Domains")
+            Return False
+        End If
+
         If RequiresLDAP = "False" Then
             LDAPPort = 2
             FQDN = FQDN & ":636" ' This is required, otherwise, if you specify just the FQDN for a domain, it appears you are trying to connect to the Global Catalogue

@@ -8,6 +8,7 @@ Public Class CheckPasswordTests
 
     Private Const Matches As String = "UserName and Password matches"
     Private Const NotFound As String = "Domain or Account not found, or UserName/Password do not match - see Error Console for more details."
+    Private Const DomainMissing As String = "In order to validate a domain account, you must add the appropriate domain onto the screen Administration -> Passwordstate Administration -> Active Directory Domains"
 
     Public Sub New()
         SiteDatabase.Reset()
@@ -43,14 +44,18 @@ Public Class CheckPasswordTests
         SiteDatabase.Execute("UPDATE PrivilegedAccounts SET Password = 'Wrong-pass1' WHERE PrivilegedAccountID = 1")
         Assert.Equal(NotFound, Page.Click("CheckPasswordButton2").VerifyStatus())
         Assert.Equal("1", ErrorCount())
+
+        ' The stored password is bound only against a registered domain.
+        Assert.Contains(DomainMissing, Page.Click("CheckPasswordButton2", "UserName", "jsmith@localhost:389").Alerts())
+        Assert.Equal(NotFound, Page.VerifyStatus())
+        Assert.Equal("1", ErrorCount())
     End Sub
 
     <Fact>
     Public Sub Check_AlertsForUserNamesItCannotCheck()
         Dim Page As SiteClient = SiteClient.OpenEditor(1)
 
-        Assert.Contains("In order to validate a domain account, you must add the appropriate domain onto the screen Administration -> Passwordstate Administration -> Active Directory Domains",
-            Page.Click("CheckPasswordButton", "UserName", "other\jsmith").Alerts())
+        Assert.Contains(DomainMissing, Page.Click("CheckPasswordButton", "UserName", "other\jsmith").Alerts())
         Assert.Contains("'UserName' field is blank, so account validation cannot occur.", Page.Click("CheckPasswordButton", "UserName", "").Alerts())
         Assert.Contains("UserName is not in correct format - please specify in format of domain\\username.", Page.Click("CheckPasswordButton", "UserName", "jsmith").Alerts())
         Assert.Contains("Could not determine FQDN for 'UserName', so account validation cannot occur.", Page.Click("CheckPasswordButton", "UserName", "jsmith@").Alerts())

@@ -165,6 +165,19 @@ Namespace Telerik.Web.UI
             End Set
         End Property
 
+        ''' <summary>Selects the item at this index; -1 leaves none chosen.</summary>
+        Public WriteOnly Property SelectedIndex As Integer
+            Set(ByVal value As Integer)
+                Items.ForEach(Sub(item) item.Selected = False)
+                If value >= 0 Then Items(value).Selected = True
+            End Set
+        End Property
+
+        ''' <summary>The index of the first item with this text, or -1.</summary>
+        Public Function FindItemIndexByText(ByVal text As String) As Integer
+            Return Items.FindIndex(Function(item) item.Text = text)
+        End Function
+
         Protected Overrides ReadOnly Property TagKey As HtmlTextWriterTag
             Get
                 Return HtmlTextWriterTag.Select
