@@ -76,7 +76,6 @@ Partial Class admin_privilegedaccounts_edit
 
     Protected Sub QueryAccountTypes()
 
-        Dim strSQL As String = ""
         Dim counter As Integer
         Dim AccountTypes_DT As New DataTable
         counter = 1
@@ -113,9 +112,9 @@ Partial Class admin_privilegedaccounts_edit
             Next
 
         Catch ex As Exception
-            HttpContext.Current.Session("ErrorCode") = ex.Message.ToString
-            HttpContext.Current.Session("stacktrace") = ex.StackTrace.ToString
-            Passwordstate.Common.AddDebugInfoData("General Error", "Error Code = " & ex.Message.ToString & ", StackTrace = " & ex.StackTrace.ToString, "Error")
+            HttpContext.Current.Session("ErrorCode") = ex.Message
+            HttpContext.Current.Session("stacktrace") = ex.StackTrace
+            Passwordstate.Common.AddDebugInfoData("General Error", "Error Code = " & ex.Message & ", StackTrace = " & ex.StackTrace, "Error")
         Finally
             AccountTypes_DT.Dispose()
         End Try
@@ -163,7 +162,6 @@ Partial Class admin_privilegedaccounts_edit
 
     Sub PopulateFields()
 
-        Dim strSQL As String = ""
         Dim PrivAccount_DT As New DataTable
 
         If Session("HidePrivAccountPasswords") = "True" Then
@@ -182,7 +180,7 @@ Partial Class admin_privilegedaccounts_edit
         PrivAccount_DT = Passwordstate.PrivilegedAccount.QueryPrivilegedAccount(Session("PrivilegedAccountID"), "", True)
 
         If PrivAccount_DT.Rows.Count = 0 Then
-            HttpContext.Current.Session("FunctionCall") = "Page = " + Page.Request.Url.AbsolutePath + ", Method = " + System.Reflection.MethodBase.GetCurrentMethod().Name.ToString
+            HttpContext.Current.Session("FunctionCall") = "Page = " + Page.Request.Url.AbsolutePath + ", Method = " + System.Reflection.MethodBase.GetCurrentMethod().Name
             ' With False the response is not ended, so this method and Page_Load carry on after
             ' the redirect is queued.
             Response.Redirect("/error/recordnotfound.aspx", False)
@@ -303,7 +301,7 @@ Partial Class admin_privilegedaccounts_edit
 
             Dim AccountName As String = DomainAndUsername(1)
 
-            If AccountName.ToString.Length > 20 Then
+            If AccountName.Length > 20 Then
                 ReturnValue = False
             End If
 
@@ -383,13 +381,13 @@ Partial Class admin_privilegedaccounts_edit
 
                     Dim JSExtender As String = "ShowVerifyStatus('UserName and Password matches');"
 
-                    ScriptManager.RegisterStartupScript(Me, Me.GetType(), "ShowMessage", JSExtender.ToString(), True)
+                    ScriptManager.RegisterStartupScript(Me, Me.GetType(), "ShowMessage", JSExtender, True)
 
                 Else
 
                     Dim JSExtender As String = "ShowVerifyStatus('Domain or Account not found, or UserName/Password do not match - see Error Console for more details.');"
 
-                    ScriptManager.RegisterStartupScript(Me, Me.GetType(), "ShowMessage", JSExtender.ToString(), True)
+                    ScriptManager.RegisterStartupScript(Me, Me.GetType(), "ShowMessage", JSExtender, True)
 
                 End If
             End If
@@ -413,12 +411,12 @@ Partial Class admin_privilegedaccounts_edit
 
                     Dim JSExtender As String = "ShowVerifyStatus('UserName and Password matches');"
 
-                    ScriptManager.RegisterStartupScript(Me, Me.GetType(), "ShowMessage", JSExtender.ToString(), True)
+                    ScriptManager.RegisterStartupScript(Me, Me.GetType(), "ShowMessage", JSExtender, True)
                 Else
 
                     Dim JSExtender As String = "ShowVerifyStatus('Domain or Account not found, or UserName/Password do not match - see Error Console for more details.');"
 
-                    ScriptManager.RegisterStartupScript(Me, Me.GetType(), "ShowMessage", JSExtender.ToString(), True)
+                    ScriptManager.RegisterStartupScript(Me, Me.GetType(), "ShowMessage", JSExtender, True)
                 End If
 
             End If
@@ -448,13 +446,13 @@ Partial Class admin_privilegedaccounts_edit
 
                     Dim JSExtender As String = "ShowVerifyStatus('UserName and Password matches');"
 
-                    ScriptManager.RegisterStartupScript(Me, Me.GetType(), "ShowMessage", JSExtender.ToString(), True)
+                    ScriptManager.RegisterStartupScript(Me, Me.GetType(), "ShowMessage", JSExtender, True)
 
                 Else
 
                     Dim JSExtender As String = "ShowVerifyStatus('Domain or Account not found, or UserName/Password do not match - see Error Console for more details.');"
 
-                    ScriptManager.RegisterStartupScript(Me, Me.GetType(), "ShowMessage", JSExtender.ToString(), True)
+                    ScriptManager.RegisterStartupScript(Me, Me.GetType(), "ShowMessage", JSExtender, True)
 
                 End If
             End If
@@ -477,12 +475,12 @@ Partial Class admin_privilegedaccounts_edit
 
                     Dim JSExtender As String = "ShowVerifyStatus('UserName and Password matches');"
 
-                    ScriptManager.RegisterStartupScript(Me, Me.GetType(), "ShowMessage", JSExtender.ToString(), True)
+                    ScriptManager.RegisterStartupScript(Me, Me.GetType(), "ShowMessage", JSExtender, True)
                 Else
 
                     Dim JSExtender As String = "ShowVerifyStatus('Domain or Account not found, or UserName/Password do not match - see Error Console for more details.');"
 
-                    ScriptManager.RegisterStartupScript(Me, Me.GetType(), "ShowMessage", JSExtender.ToString(), True)
+                    ScriptManager.RegisterStartupScript(Me, Me.GetType(), "ShowMessage", JSExtender, True)
                 End If
 
             End If
@@ -495,7 +493,6 @@ Partial Class admin_privilegedaccounts_edit
     End Sub
 
     Public Function AuthenticateAccount(ByVal ADDomainNetBIOS As String) As Boolean
-        Dim ValidateAD As Boolean = False
         Dim ADServerFQDN As String = ""
         Dim ADDomainLDAP As String = ""
         Dim ADUsername As String = ""
@@ -577,7 +574,7 @@ Partial Class admin_privilegedaccounts_edit
             End If
 
         Catch ex As Exception
-            Passwordstate.Common.AddDebugInfoDataNoRedirect("General Error", "Failed to validate Privileged Account Credential with the following error: " & ex.Message.ToString, "Error")
+            Passwordstate.Common.AddDebugInfoDataNoRedirect("General Error", "Failed to validate Privileged Account Credential with the following error: " & ex.Message, "Error")
             LoginResults = False
         End Try
 
@@ -605,7 +602,6 @@ Partial Class admin_privilegedaccounts_edit
 
 
     Public Function AuthenticateAccountFQDN(ByVal FQDN As String) As Boolean
-        Dim ValidateAD As Boolean = False
         Dim ADUsername As String = ""
         Dim RequiresLDAP As Boolean = True
         Dim LDAPPort As Integer = 1
@@ -670,7 +666,7 @@ Partial Class admin_privilegedaccounts_edit
             End Using
 
         Catch ex As Exception
-            Passwordstate.Common.AddDebugInfoDataNoRedirect("General Error", "Failed to validate Privileged Account Credential with the following error: " & ex.Message.ToString, "Error")
+            Passwordstate.Common.AddDebugInfoDataNoRedirect("General Error", "Failed to validate Privileged Account Credential with the following error: " & ex.Message, "Error")
             LoginResults = False
         End Try
 
