@@ -497,7 +497,7 @@ Partial Class admin_privilegedaccounts_edit
         Dim ADDomainLDAP As String = ""
         Dim ADUsername As String = ""
         Dim RequiresLDAP As Boolean = True
-        Dim LDAPPort As Integer = 1
+        Dim AuthenticationType As AuthenticationTypes = AuthenticationTypes.Secure
         Dim LoginResults As Boolean = False
         Dim ADPassword As String = ""
 
@@ -527,7 +527,7 @@ Partial Class admin_privilegedaccounts_edit
 
                 ADServerFQDN = dr("FQDN").ToString
                 ADDomainLDAP = dr("ADDomainLDAP").ToString
-                RequiresLDAP = dr("LDAP").ToString
+                RequiresLDAP = dr("LDAP")
             Next
 
             ADInfo_DT.Dispose()
@@ -536,20 +536,18 @@ Partial Class admin_privilegedaccounts_edit
                 RadAjaxManager1.Alert("In order to validate a domain account, you must add the appropriate domain onto the screen Administration -> Passwordstate Administration -> Active Directory Domains")
             Else
 
-                ' RequiresLDAP is a Boolean compared with the string "False". When the domain
-                ' row's LDAP flag is false, the connection switches to SSL on port 636.
-                If RequiresLDAP = "False" Then
-                    LDAPPort = 2
+                ' When the domain row's LDAP flag is false, the connection switches to SSL on port 636.
+                If RequiresLDAP = False Then
+                    AuthenticationType = AuthenticationTypes.SecureSocketsLayer
                     ADServerFQDN = ADServerFQDN & ":636" ' This is required, otherwise, if you specify just the FQDN for a domain, it appears you are trying to connect to the Global Catalogue
                 End If
 
                 Dim myDomain As String = LCase(UserName.Text)
 
-                ' The fourth argument is an AuthenticationTypes value, so 1 means Secure and 2
-                ' means SecureSocketsLayer. The bind only happens when FindOne runs. Wrong
-                ' credentials surface there as an exception, which is caught below, so False
-                ' covers a bad password as well as an account that is not found.
-                Using de As DirectoryEntry = New DirectoryEntry("LDAP://" & ADServerFQDN, myDomain, ADPassword, LDAPPort)
+                ' The bind only happens when FindOne runs. Wrong credentials surface there as an
+                ' exception, which is caught below, so False covers a bad password as well as an
+                ' account that is not found.
+                Using de As DirectoryEntry = New DirectoryEntry("LDAP://" & ADServerFQDN, myDomain, ADPassword, AuthenticationType)
 
                     Dim deSearch As DirectorySearcher
                     Dim srResults As SearchResult
@@ -604,7 +602,7 @@ Partial Class admin_privilegedaccounts_edit
     Public Function AuthenticateAccountFQDN(ByVal FQDN As String) As Boolean
         Dim ADUsername As String = ""
         Dim RequiresLDAP As Boolean = True
-        Dim LDAPPort As Integer = 1
+        Dim AuthenticationType As AuthenticationTypes = AuthenticationTypes.Secure
         Dim LoginResults As Boolean = False
         Dim ADPassword As String = ""
 
@@ -622,7 +620,7 @@ Partial Class admin_privilegedaccounts_edit
         ADInfo_DT = Passwordstate.ActiveDirectory.QueryADDomainByFQDN(FQDN)
 
         For Each dr As DataRow In ADInfo_DT.Rows
-            RequiresLDAP = dr("LDAP").ToString
+            RequiresLDAP = dr("LDAP")
         Next
 
         ADInfo_DT.Dispose()
@@ -633,8 +631,8 @@ Partial Class admin_privilegedaccounts_edit
             Return False
         End If
 
-        If RequiresLDAP = "False" Then
-            LDAPPort = 2
+        If RequiresLDAP = False Then
+            AuthenticationType = AuthenticationTypes.SecureSocketsLayer
             FQDN = FQDN & ":636" ' This is required, otherwise, if you specify just the FQDN for a domain, it appears you are trying to connect to the Global Catalogue
         End If
 
@@ -642,7 +640,7 @@ Partial Class admin_privilegedaccounts_edit
 
             Dim myDomain As String = LCase(UserName.Text)
 
-            Using de As DirectoryEntry = New DirectoryEntry("LDAP://" & FQDN, myDomain, ADPassword, LDAPPort)
+            Using de As DirectoryEntry = New DirectoryEntry("LDAP://" & FQDN, myDomain, ADPassword, AuthenticationType)
 
                 Dim deSearch As DirectorySearcher
                 Dim srResults As SearchResult

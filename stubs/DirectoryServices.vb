@@ -13,6 +13,11 @@ Imports System.Text.RegularExpressions
 
 Namespace System.DirectoryServices
 
+    Public Enum AuthenticationTypes
+        Secure = 1
+        SecureSocketsLayer = 2
+    End Enum
+
     Public Class DirectoryEntry
         Implements IDisposable
 
@@ -22,7 +27,7 @@ Namespace System.DirectoryServices
         Friend ReadOnly Username As String
         Friend ReadOnly Password As String
 
-        Public Sub New(ByVal path As String, ByVal username As String, ByVal password As String, ByVal authenticationType As Integer)
+        Public Sub New(ByVal path As String, ByVal username As String, ByVal password As String, ByVal authenticationType As AuthenticationTypes)
             Dim Address As New Uri(path)
             Host = Address.Host
             Port = If(Address.Port > 0, Address.Port, 389)
