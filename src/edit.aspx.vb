@@ -542,12 +542,12 @@ Partial Class admin_privilegedaccounts_edit
                     ADServerFQDN = ADServerFQDN & ":636" ' This is required, otherwise, if you specify just the FQDN for a domain, it appears you are trying to connect to the Global Catalogue
                 End If
 
-                Dim myDomain As String = LCase(UserName.Text)
+                Dim BindUserName As String = LCase(UserName.Text)
 
                 ' The bind only happens when FindOne runs. Wrong credentials surface there as an
                 ' exception, which is caught below, so False covers a bad password as well as an
                 ' account that is not found.
-                Using de As DirectoryEntry = New DirectoryEntry("LDAP://" & ADServerFQDN, myDomain, ADPassword, AuthenticationType)
+                Using de As DirectoryEntry = New DirectoryEntry("LDAP://" & ADServerFQDN, BindUserName, ADPassword, AuthenticationType)
 
                     Dim deSearch As DirectorySearcher
                     Dim srResults As SearchResult
@@ -638,16 +638,16 @@ Partial Class admin_privilegedaccounts_edit
 
         Try
 
-            Dim myDomain As String = LCase(UserName.Text)
+            Dim BindUserName As String = LCase(UserName.Text)
 
-            Using de As DirectoryEntry = New DirectoryEntry("LDAP://" & FQDN, myDomain, ADPassword, AuthenticationType)
+            Using de As DirectoryEntry = New DirectoryEntry("LDAP://" & FQDN, BindUserName, ADPassword, AuthenticationType)
 
                 Dim deSearch As DirectorySearcher
                 Dim srResults As SearchResult
 
                 deSearch = New DirectorySearcher(de)
                 ' Here the whole lowercased UPN is both the bind name and the search value.
-                deSearch.Filter = "(userPrincipalName=" & EscapeLdapFilterValue(myDomain) & ")"
+                deSearch.Filter = "(userPrincipalName=" & EscapeLdapFilterValue(BindUserName) & ")"
                 deSearch.PropertiesToLoad.Add("cn")
 
                 srResults = deSearch.FindOne()
